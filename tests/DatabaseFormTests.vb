@@ -1,4 +1,3 @@
-Imports Database
 Imports MySql.Data.MySqlClient
 
 ' Runs the form against the MariaDB database that stubs/gamedb.sql sets up; each test writes its own rows.
