@@ -34,13 +34,13 @@ Public Class DatabaseForm
                 myDataAdapter.Fill(dtAssets)
                 comboboxgmname.DataSource = dtAssets
                 comboboxgmname.DisplayMember = "char_name"
-                comboboxgmname.SelectedIndex = 1
-                comboboxgmname.SelectedIndex = 0
+                If dtAssets.Rows.Count > 1 Then comboboxgmname.SelectedIndex = 1
+                If dtAssets.Rows.Count > 0 Then comboboxgmname.SelectedIndex = 0
                 ' Binding the same DataTable as comboboxgmname keeps both boxes on the same row.
                 comboboxgmaccount.DataSource = dtAssets
                 comboboxgmaccount.DisplayMember = "account_name"
-                comboboxgmaccount.SelectedIndex = 1
-                comboboxgmaccount.SelectedIndex = 0
+                If dtAssets.Rows.Count > 1 Then comboboxgmaccount.SelectedIndex = 1
+                If dtAssets.Rows.Count > 0 Then comboboxgmaccount.SelectedIndex = 0
             Catch sqlException As MySqlException
                 MsgBox(sqlException.Message)
             End Try

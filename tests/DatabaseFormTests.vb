@@ -52,6 +52,13 @@ Public Class DatabaseFormTests
             names.SelectedIndex = 1
             Assert.Equal("acc3", Find(Of ComboBox)(form, "comboboxgmaccount").Text)
         End Using
+        ' With one game master, or none, the form still loads.
+        For Each gm In {"GmTwo", "GmOne"}
+            Execute("DELETE FROM characters WHERE char_name = @p0", gm)
+            Using form = OpenForm()
+                Assert.Equal(If(gm = "GmTwo", 1, 0), Find(Of ComboBox)(form, "comboboxgmname").Items.Count)
+            End Using
+        Next
     End Sub
 
     <Fact>
