@@ -16,7 +16,7 @@ Public Class DatabaseForm
         Dim myConnection As New MySqlConnection()
         Dim myCommand As New MySqlCommand()
         Dim myDataAdapter As New MySqlDataAdapter()
-        Dim dtAssets As New DataTable()
+        Dim dtGameMasters As New DataTable()
         Dim myQuery As String
 
         ' Characters with an access level of 1 or more are the game masters listed in the name
@@ -31,16 +31,16 @@ Public Class DatabaseForm
                 myCommand.Connection = myConnection
                 myCommand.CommandText = myQuery
                 myDataAdapter.SelectCommand = myCommand
-                myDataAdapter.Fill(dtAssets)
-                comboboxgmname.DataSource = dtAssets
+                myDataAdapter.Fill(dtGameMasters)
+                comboboxgmname.DataSource = dtGameMasters
                 comboboxgmname.DisplayMember = "char_name"
-                If dtAssets.Rows.Count > 1 Then comboboxgmname.SelectedIndex = 1
-                If dtAssets.Rows.Count > 0 Then comboboxgmname.SelectedIndex = 0
+                If dtGameMasters.Rows.Count > 1 Then comboboxgmname.SelectedIndex = 1
+                If dtGameMasters.Rows.Count > 0 Then comboboxgmname.SelectedIndex = 0
                 ' Binding the same DataTable as comboboxgmname keeps both boxes on the same row.
-                comboboxgmaccount.DataSource = dtAssets
+                comboboxgmaccount.DataSource = dtGameMasters
                 comboboxgmaccount.DisplayMember = "account_name"
-                If dtAssets.Rows.Count > 1 Then comboboxgmaccount.SelectedIndex = 1
-                If dtAssets.Rows.Count > 0 Then comboboxgmaccount.SelectedIndex = 0
+                If dtGameMasters.Rows.Count > 1 Then comboboxgmaccount.SelectedIndex = 1
+                If dtGameMasters.Rows.Count > 0 Then comboboxgmaccount.SelectedIndex = 0
             Catch sqlException As MySqlException
                 MsgBox(sqlException.Message)
             End Try
@@ -57,7 +57,7 @@ Public Class DatabaseForm
         Dim myConnection As New MySqlConnection()
         Dim myCommand As New MySqlCommand()
         Dim myDataAdapter As New MySqlDataAdapter()
-        Dim dtAssets As New DataTable()
+        Dim dtGMLog As New DataTable()
         Dim myQuery As String
 
         ' Radio buttons in GroupBox1 are exclusive and All starts checked, so exactly one branch
@@ -93,11 +93,11 @@ Public Class DatabaseForm
                 ' follows the chosen name.
                 myCommand.Parameters.AddWithValue("@gmname", comboboxgmaccount.Text & " - " & comboboxgmname.Text)
                 myDataAdapter.SelectCommand = myCommand
-                myDataAdapter.Fill(dtAssets)
+                myDataAdapter.Fill(dtGMLog)
 
                 ' The grid's columns follow the SELECT list, so changing a query changes the
                 ' displayed columns.
-                statusView.DataSource = dtAssets
+                statusView.DataSource = dtGMLog
                 databasemain.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCells
             Catch sqlException As MySqlException
                 MsgBox(sqlException.Message)
